@@ -72,3 +72,28 @@ Module UI
         Return shown
     End Function
 End Module
+
+''' <summary>The X clipboard as another program uses it, through xclip.</summary>
+Module XClipboard
+    ''' <summary>Offers the picture as image/png, or empty text when it is Nothing.</summary>
+    Public Sub Offer(ByVal picture As Bitmap)
+        Dim file = "/dev/null"
+        If picture IsNot Nothing Then
+            file = IO.Path.GetTempFileName()
+            picture.Save(file, Imaging.ImageFormat.Png)
+        End If
+        Diagnostics.Process.Start("xclip", "-selection clipboard -t " & If(picture Is Nothing, "UTF8_STRING", "image/png") & " -i " & file).WaitForExit()
+    End Sub
+
+    ''' <summary>What the clipboard gives for the target: image/png or UTF8_STRING.</summary>
+    Public Function Read(ByVal target As String) As IO.MemoryStream
+        Dim start As New Diagnostics.ProcessStartInfo("xclip", "-selection clipboard -t " & target & " -o") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim output As New IO.MemoryStream()
+        Using process = Diagnostics.Process.Start(start)
+            process.StandardOutput.BaseStream.CopyTo(output)
+            process.WaitForExit()
+        End Using
+        output.Position = 0
+        Return output
+    End Function
+End Module
