@@ -66,6 +66,7 @@ Partial Class FRMmimages
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.PictureBox1.TabIndex = 1
         Me.PictureBox1.TabStop = False
+        Me.PictureBox1.WaitOnLoad = True
         '
         'BTcolaimage1
         '
@@ -130,6 +131,7 @@ Partial Class FRMmimages
         Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.PictureBox2.TabIndex = 5
         Me.PictureBox2.TabStop = False
+        Me.PictureBox2.WaitOnLoad = True
         '
         'BTsave1
         '

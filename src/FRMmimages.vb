@@ -213,9 +213,9 @@ Public Class FRMmimages
             MsgBox(MSG12extensoesimagens, vbInformation)
             ' Cancel returns "", which is still assigned to ImageLocation and urlbackup.
             Dim urlimage As String = InputBox(Me.MSG10informaurl)
-            PictureBox1.ImageLocation = urlimage
             ' The URL is kept so the clipboard can be given back the text after the load attempt.
             Me.urlbackup = urlimage
+            PictureBox1.ImageLocation = urlimage
             Clipboard.Clear()
             ' The loaded picture goes through the clipboard so that it gets the same Bitmap checks
             ' and sizing as the clipboard paste. When the URL is not empty, every path below then
@@ -273,8 +273,8 @@ Public Class FRMmimages
         Try
             MsgBox(MSG12extensoesimagens, vbInformation)
             Dim urlimage As String = InputBox(Me.MSG10informaurl)
-            PictureBox2.ImageLocation = urlimage
             Me.urlbackup = urlimage
+            PictureBox2.ImageLocation = urlimage
             Clipboard.Clear()
             Clipboard.SetDataObject(Me.PictureBox2.Image)
 
