@@ -320,10 +320,11 @@ Public Class FRMmimages
 
     Private Sub BTsave1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTsave1.Click
         Try
-            ' The leading backslash lets the name be appended directly to the folder. For example,
-            ' C:\Pics gives C:\Pics\CopyDream_Image1.jpg. The fixed name makes every slot 1 save
-            ' target the same file.
-            Me.FILE1 = "\CopyDream_Image1.jpg"
+            ' The leading separator of the platform lets the name be appended directly to the
+            ' folder. For example, C:\Pics gives C:\Pics\CopyDream_Image1.jpg, and /tmp/pics gives
+            ' /tmp/pics/CopyDream_Image1.jpg. The fixed name makes every slot 1 save target the
+            ' same file.
+            Me.FILE1 = IO.Path.DirectorySeparatorChar & "CopyDream_Image1.jpg"
             Me.PATH1 = ""
             ' The DialogResult is ignored. Cancel is detected only through an empty SelectedPath.
             FolderBrowserDialog1.ShowDialog()
@@ -384,7 +385,7 @@ Public Class FRMmimages
     ''' </summary>
     Private Sub BTsave2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTsave2.Click
         Try
-            Me.FILE2 = "\CopyDream_Image2.jpg"
+            Me.FILE2 = IO.Path.DirectorySeparatorChar & "CopyDream_Image2.jpg"
             Me.PATH2 = ""
             FolderBrowserDialog2.ShowDialog()
             Me.PATH2 = Me.FolderBrowserDialog2.SelectedPath
