@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Test helpers. Each test runs on a thread of its own, where the program's default forms
 ''' (My.Forms) are new, and a timer answers the modal boxes that a click opens.
@@ -52,7 +50,7 @@ Module UI
                                    If box Is Nothing Then Return
                                    answered.Add(box)
                                    Dim answer As Object = If(pending.Count > 0, pending.Dequeue(), DialogResult.OK)
-                                   Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+                                   Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
                                    If box.GetType().Name = "MessageBoxForm" Then
                                        shown.Add(CStr(box.GetType().GetField("msgbox_text", flags).GetValue(box)))
                                        box.DialogResult = CType(answer, DialogResult)
