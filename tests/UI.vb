@@ -38,7 +38,7 @@ Module UI
     ''' <summary>
     ''' Clicks the button and answers each modal box in turn: a message box with the given
     ''' DialogResult, an input box by typing the given String, the folder dialog by choosing the
-    ''' given folder. Returns the boxes' texts in order.
+    ''' given folder. Returns the texts of the message and input boxes in order.
     ''' </summary>
     Public Function Click(ByVal button As Button, ByVal ParamArray answers As Object()) As List(Of String)
         Dim shown As New List(Of String)
@@ -51,12 +51,12 @@ Module UI
                                    answered.Add(box)
                                    Dim answer As Object = If(pending.Count > 0, pending.Dequeue(), DialogResult.OK)
                                    Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                   Dim folderDialog = TryCast(box.GetType().GetField("owner", flags)?.GetValue(box), FolderBrowserDialog)
                                    If box.GetType().Name = "MessageBoxForm" Then
                                        shown.Add(CStr(box.GetType().GetField("msgbox_text", flags).GetValue(box)))
                                        box.DialogResult = CType(answer, DialogResult)
-                                   ElseIf TypeOf box.GetType().GetField("owner", flags)?.GetValue(box) Is FolderBrowserDialog Then
-                                       shown.Add(box.Text)
-                                       CType(box.GetType().GetField("owner", flags).GetValue(box), FolderBrowserDialog).SelectedPath = CStr(answer)
+                                   ElseIf folderDialog IsNot Nothing Then
+                                       folderDialog.SelectedPath = CStr(answer)
                                        box.DialogResult = DialogResult.OK
                                    Else
                                        shown.Add(box.Controls.OfType(Of Label).First().Text)
